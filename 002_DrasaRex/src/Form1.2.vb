@@ -88,6 +88,8 @@ Partial Public Class Form1
     Public grudzien As Integer
     Public enable_tcrit As Byte
     Public frmver As Integer
+    Public str_filename As String
+    Public lc As Integer
 #End Region
 
 
@@ -177,6 +179,7 @@ Err_Handler:
         TabPage3.Enabled = False
         TabPage4.Enabled = False
         TabPage5.Enabled = False
+        TabPage6.Enabled = False
         TabPage7.Enabled = False
         TabPage8.Enabled = False
 

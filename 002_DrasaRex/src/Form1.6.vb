@@ -61,74 +61,74 @@ Partial Public Class Form1
         ' the previous image in place.
         Select Case tekstNaLiscie
             Case CStr(1)
-                PictureBox2.Image = My.Resources._1
+                PictureBox2.Image = Global.My.Resources._1
 
             Case CStr(2)
-                PictureBox2.Image = My.Resources._2
+                PictureBox2.Image = Global.My.Resources._2
             Case CStr(3)
-                PictureBox2.Image = My.Resources._3
+                PictureBox2.Image = Global.My.Resources._3
             Case CStr(4)
-                PictureBox2.Image = My.Resources._4
+                PictureBox2.Image = Global.My.Resources._4
 
             Case CStr(5)
-                PictureBox2.Image = My.Resources._5
+                PictureBox2.Image = Global.My.Resources._5
             Case CStr(6)
-                PictureBox2.Image = My.Resources._6
+                PictureBox2.Image = Global.My.Resources._6
             Case CStr(7)
-                PictureBox2.Image = My.Resources._7
+                PictureBox2.Image = Global.My.Resources._7
             Case CStr(8)
-                PictureBox2.Image = My.Resources._8
+                PictureBox2.Image = Global.My.Resources._8
 
             Case CStr(9)
-                PictureBox2.Image = My.Resources._9
+                PictureBox2.Image = Global.My.Resources._9
             Case CStr(10)
-                PictureBox2.Image = My.Resources._10
+                PictureBox2.Image = Global.My.Resources._10
             Case CStr(11)
-                PictureBox2.Image = My.Resources._11
+                PictureBox2.Image = Global.My.Resources._11
             Case CStr(12)
-                PictureBox2.Image = My.Resources._12
+                PictureBox2.Image = Global.My.Resources._12
 
 
             Case CStr(13)
-                PictureBox2.Image = My.Resources._13
+                PictureBox2.Image = Global.My.Resources._13
             Case CStr(14)
-                PictureBox2.Image = My.Resources._14
+                PictureBox2.Image = Global.My.Resources._14
             Case CStr(15)
-                PictureBox2.Image = My.Resources._15
+                PictureBox2.Image = Global.My.Resources._15
             Case CStr(16)
-                PictureBox2.Image = My.Resources._16
+                PictureBox2.Image = Global.My.Resources._16
 
 
             Case CStr(17)
-                PictureBox2.Image = My.Resources._17
+                PictureBox2.Image = Global.My.Resources._17
             Case CStr(18)
-                PictureBox2.Image = My.Resources._18
+                PictureBox2.Image = Global.My.Resources._18
             Case CStr(19)
-                PictureBox2.Image = My.Resources._19
+                PictureBox2.Image = Global.My.Resources._19
             Case CStr(20)
-                PictureBox2.Image = My.Resources._20
+                PictureBox2.Image = Global.My.Resources._20
 
 
             Case CStr(21)
-                PictureBox2.Image = My.Resources._21
+                PictureBox2.Image = Global.My.Resources._21
             Case CStr(22)
-                PictureBox2.Image = My.Resources._22
+                PictureBox2.Image = Global.My.Resources._22
             Case CStr(23)
-                PictureBox2.Image = My.Resources._23
+                PictureBox2.Image = Global.My.Resources._23
             Case CStr(24)
-                PictureBox2.Image = My.Resources._24
+                PictureBox2.Image = Global.My.Resources._24
 
 
             Case CStr(25)
-                PictureBox2.Image = My.Resources._25
+                PictureBox2.Image = Global.My.Resources._25
             Case CStr(26)
-                PictureBox2.Image = My.Resources._26
+                PictureBox2.Image = Global.My.Resources._26
             Case CStr(27)
-                PictureBox2.Image = My.Resources._27
+                PictureBox2.Image = Global.My.Resources._27
             Case CStr(28)
-                PictureBox2.Image = My.Resources._28
+                PictureBox2.Image = Global.My.Resources._28
             Case CStr(29)
-                PictureBox2.Image = My.Resources._29
+                PictureBox2.Image = Global.My.Resources._29
         End Select
 
 
@@ -466,7 +466,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub VButton1_Click(sender As Object, e As EventArgs)
+    Private Sub VButton1_Click(sender As Object, e As EventArgs) Handles VButton1.Click
 
     End Sub
 

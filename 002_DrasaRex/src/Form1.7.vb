@@ -172,7 +172,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button27_Click_2(sender As Object, e As EventArgs)
+    Private Sub Button27_Click_2(sender As Object, e As EventArgs) Handles Button27.Click
 
         Dim Price As String = RichTextBox1.Text
         Dim ArrPrice() As String = Split(Price, ",")
@@ -477,7 +477,7 @@ Partial Public Class Form1
 
     End Sub
 
-    Private Sub Button31_Click(sender As Object, e As EventArgs)
+    Private Sub Button31_Click(sender As Object, e As EventArgs) Handles Button31.Click
     End Sub
 
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
@@ -532,7 +532,7 @@ Partial Public Class Form1
     End Sub
     Private Sub Label47_Click(sender As Object, e As EventArgs) Handles Label47.Click
     End Sub
-    Private Sub VCheckBox2_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub VCheckBox2_CheckedChanged(sender As Object, e As EventArgs) Handles VCheckBox2.CheckedChanged
         If ver = 1 Then firmware.Show()
     End Sub
 
