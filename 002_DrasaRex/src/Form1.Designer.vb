@@ -1626,21 +1626,21 @@ Partial Class Form1
         'Label61
         '
         Me.Label61.AutoSize = True
-        Me.Label61.Location = New System.Drawing.Point(530, 48)
+        Me.Label61.Location = New System.Drawing.Point(530, 45)
         Me.Label61.Name = "Label61"
         Me.Label61.TabIndex = 7
         Me.Label61.Text = "Level 1:"
         '
         'NumericUpDown4
         '
-        Me.NumericUpDown4.Location = New System.Drawing.Point(590, 45)
+        Me.NumericUpDown4.Location = New System.Drawing.Point(590, 42)
         Me.NumericUpDown4.Name = "NumericUpDown4"
         Me.NumericUpDown4.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown4.TabIndex = 8
         '
         'VTrackBar19
         '
-        Me.VTrackBar19.Location = New System.Drawing.Point(655, 42)
+        Me.VTrackBar19.Location = New System.Drawing.Point(655, 39)
         Me.VTrackBar19.Maximum = 250
         Me.VTrackBar19.Name = "VTrackBar19"
         Me.VTrackBar19.Size = New System.Drawing.Size(190, 30)
@@ -1649,21 +1649,21 @@ Partial Class Form1
         'Label62
         '
         Me.Label62.AutoSize = True
-        Me.Label62.Location = New System.Drawing.Point(530, 78)
+        Me.Label62.Location = New System.Drawing.Point(530, 85)
         Me.Label62.Name = "Label62"
         Me.Label62.TabIndex = 10
         Me.Label62.Text = "Level 2:"
         '
         'NumericUpDown6
         '
-        Me.NumericUpDown6.Location = New System.Drawing.Point(590, 75)
+        Me.NumericUpDown6.Location = New System.Drawing.Point(590, 82)
         Me.NumericUpDown6.Name = "NumericUpDown6"
         Me.NumericUpDown6.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown6.TabIndex = 11
         '
         'VTrackBar14
         '
-        Me.VTrackBar14.Location = New System.Drawing.Point(655, 72)
+        Me.VTrackBar14.Location = New System.Drawing.Point(655, 79)
         Me.VTrackBar14.Maximum = 250
         Me.VTrackBar14.Name = "VTrackBar14"
         Me.VTrackBar14.Size = New System.Drawing.Size(190, 30)
@@ -1672,21 +1672,21 @@ Partial Class Form1
         'Label63
         '
         Me.Label63.AutoSize = True
-        Me.Label63.Location = New System.Drawing.Point(530, 108)
+        Me.Label63.Location = New System.Drawing.Point(530, 125)
         Me.Label63.Name = "Label63"
         Me.Label63.TabIndex = 13
         Me.Label63.Text = "Level 3:"
         '
         'NumericUpDown9
         '
-        Me.NumericUpDown9.Location = New System.Drawing.Point(590, 105)
+        Me.NumericUpDown9.Location = New System.Drawing.Point(590, 122)
         Me.NumericUpDown9.Name = "NumericUpDown9"
         Me.NumericUpDown9.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown9.TabIndex = 14
         '
         'VTrackBar13
         '
-        Me.VTrackBar13.Location = New System.Drawing.Point(655, 102)
+        Me.VTrackBar13.Location = New System.Drawing.Point(655, 119)
         Me.VTrackBar13.Maximum = 250
         Me.VTrackBar13.Name = "VTrackBar13"
         Me.VTrackBar13.Size = New System.Drawing.Size(190, 30)
@@ -1695,21 +1695,21 @@ Partial Class Form1
         'Label64
         '
         Me.Label64.AutoSize = True
-        Me.Label64.Location = New System.Drawing.Point(530, 138)
+        Me.Label64.Location = New System.Drawing.Point(530, 165)
         Me.Label64.Name = "Label64"
         Me.Label64.TabIndex = 16
         Me.Label64.Text = "Level 4:"
         '
         'NumericUpDown8
         '
-        Me.NumericUpDown8.Location = New System.Drawing.Point(590, 135)
+        Me.NumericUpDown8.Location = New System.Drawing.Point(590, 162)
         Me.NumericUpDown8.Name = "NumericUpDown8"
         Me.NumericUpDown8.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown8.TabIndex = 17
         '
         'VTrackBar11
         '
-        Me.VTrackBar11.Location = New System.Drawing.Point(655, 132)
+        Me.VTrackBar11.Location = New System.Drawing.Point(655, 159)
         Me.VTrackBar11.Maximum = 250
         Me.VTrackBar11.Name = "VTrackBar11"
         Me.VTrackBar11.Size = New System.Drawing.Size(190, 30)
@@ -1718,21 +1718,21 @@ Partial Class Form1
         'Label65
         '
         Me.Label65.AutoSize = True
-        Me.Label65.Location = New System.Drawing.Point(530, 168)
+        Me.Label65.Location = New System.Drawing.Point(530, 205)
         Me.Label65.Name = "Label65"
         Me.Label65.TabIndex = 19
         Me.Label65.Text = "Level 5:"
         '
         'NumericUpDown10
         '
-        Me.NumericUpDown10.Location = New System.Drawing.Point(590, 165)
+        Me.NumericUpDown10.Location = New System.Drawing.Point(590, 202)
         Me.NumericUpDown10.Name = "NumericUpDown10"
         Me.NumericUpDown10.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown10.TabIndex = 20
         '
         'VTrackBar17
         '
-        Me.VTrackBar17.Location = New System.Drawing.Point(655, 162)
+        Me.VTrackBar17.Location = New System.Drawing.Point(655, 199)
         Me.VTrackBar17.Maximum = 250
         Me.VTrackBar17.Name = "VTrackBar17"
         Me.VTrackBar17.Size = New System.Drawing.Size(190, 30)
@@ -1741,7 +1741,7 @@ Partial Class Form1
         'Label72
         '
         Me.Label72.AutoSize = True
-        Me.Label72.Location = New System.Drawing.Point(850, 168)
+        Me.Label72.Location = New System.Drawing.Point(850, 205)
         Me.Label72.Name = "Label72"
         Me.Label72.TabIndex = 22
         Me.Label72.Text = "0"
@@ -1749,21 +1749,21 @@ Partial Class Form1
         'Label66
         '
         Me.Label66.AutoSize = True
-        Me.Label66.Location = New System.Drawing.Point(530, 198)
+        Me.Label66.Location = New System.Drawing.Point(530, 245)
         Me.Label66.Name = "Label66"
         Me.Label66.TabIndex = 23
         Me.Label66.Text = "Level 6:"
         '
         'NumericUpDown11
         '
-        Me.NumericUpDown11.Location = New System.Drawing.Point(590, 195)
+        Me.NumericUpDown11.Location = New System.Drawing.Point(590, 242)
         Me.NumericUpDown11.Name = "NumericUpDown11"
         Me.NumericUpDown11.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown11.TabIndex = 24
         '
         'VTrackBar12
         '
-        Me.VTrackBar12.Location = New System.Drawing.Point(655, 192)
+        Me.VTrackBar12.Location = New System.Drawing.Point(655, 239)
         Me.VTrackBar12.Maximum = 250
         Me.VTrackBar12.Name = "VTrackBar12"
         Me.VTrackBar12.Size = New System.Drawing.Size(190, 30)
@@ -1772,7 +1772,7 @@ Partial Class Form1
         'Label73
         '
         Me.Label73.AutoSize = True
-        Me.Label73.Location = New System.Drawing.Point(850, 198)
+        Me.Label73.Location = New System.Drawing.Point(850, 245)
         Me.Label73.Name = "Label73"
         Me.Label73.TabIndex = 26
         Me.Label73.Text = "0"
@@ -1780,21 +1780,21 @@ Partial Class Form1
         'Label67
         '
         Me.Label67.AutoSize = True
-        Me.Label67.Location = New System.Drawing.Point(530, 228)
+        Me.Label67.Location = New System.Drawing.Point(530, 285)
         Me.Label67.Name = "Label67"
         Me.Label67.TabIndex = 27
         Me.Label67.Text = "Level 7:"
         '
         'NumericUpDown12
         '
-        Me.NumericUpDown12.Location = New System.Drawing.Point(590, 225)
+        Me.NumericUpDown12.Location = New System.Drawing.Point(590, 282)
         Me.NumericUpDown12.Name = "NumericUpDown12"
         Me.NumericUpDown12.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown12.TabIndex = 28
         '
         'VTrackBar18
         '
-        Me.VTrackBar18.Location = New System.Drawing.Point(655, 222)
+        Me.VTrackBar18.Location = New System.Drawing.Point(655, 279)
         Me.VTrackBar18.Maximum = 250
         Me.VTrackBar18.Name = "VTrackBar18"
         Me.VTrackBar18.Size = New System.Drawing.Size(190, 30)
@@ -1803,7 +1803,7 @@ Partial Class Form1
         'Label74
         '
         Me.Label74.AutoSize = True
-        Me.Label74.Location = New System.Drawing.Point(850, 228)
+        Me.Label74.Location = New System.Drawing.Point(850, 285)
         Me.Label74.Name = "Label74"
         Me.Label74.TabIndex = 30
         Me.Label74.Text = "0"
@@ -1811,21 +1811,21 @@ Partial Class Form1
         'Label68
         '
         Me.Label68.AutoSize = True
-        Me.Label68.Location = New System.Drawing.Point(530, 258)
+        Me.Label68.Location = New System.Drawing.Point(530, 325)
         Me.Label68.Name = "Label68"
         Me.Label68.TabIndex = 31
         Me.Label68.Text = "Level 8:"
         '
         'NumericUpDown13
         '
-        Me.NumericUpDown13.Location = New System.Drawing.Point(590, 255)
+        Me.NumericUpDown13.Location = New System.Drawing.Point(590, 322)
         Me.NumericUpDown13.Name = "NumericUpDown13"
         Me.NumericUpDown13.Size = New System.Drawing.Size(60, 20)
         Me.NumericUpDown13.TabIndex = 32
         '
         'VTrackBar16
         '
-        Me.VTrackBar16.Location = New System.Drawing.Point(655, 252)
+        Me.VTrackBar16.Location = New System.Drawing.Point(655, 319)
         Me.VTrackBar16.Maximum = 250
         Me.VTrackBar16.Name = "VTrackBar16"
         Me.VTrackBar16.Size = New System.Drawing.Size(190, 30)
@@ -1834,7 +1834,7 @@ Partial Class Form1
         'Label75
         '
         Me.Label75.AutoSize = True
-        Me.Label75.Location = New System.Drawing.Point(850, 258)
+        Me.Label75.Location = New System.Drawing.Point(850, 325)
         Me.Label75.Name = "Label75"
         Me.Label75.TabIndex = 34
         Me.Label75.Text = "0"
@@ -1844,7 +1844,7 @@ Partial Class Form1
         Me.CheckBox3.AutoSize = True
         Me.CheckBox3.Checked = True
         Me.CheckBox3.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.CheckBox3.Location = New System.Drawing.Point(530, 292)
+        Me.CheckBox3.Location = New System.Drawing.Point(530, 364)
         Me.CheckBox3.Name = "CheckBox3"
         Me.CheckBox3.TabIndex = 35
         Me.CheckBox3.Text = "Live preview"
@@ -1852,7 +1852,7 @@ Partial Class Form1
         '
         'Button3
         '
-        Me.Button3.Location = New System.Drawing.Point(530, 320)
+        Me.Button3.Location = New System.Drawing.Point(650, 360)
         Me.Button3.Name = "Button3"
         Me.Button3.Size = New System.Drawing.Size(110, 25)
         Me.Button3.TabIndex = 36
@@ -1861,7 +1861,7 @@ Partial Class Form1
         '
         'Button20
         '
-        Me.Button20.Location = New System.Drawing.Point(12, 360)
+        Me.Button20.Location = New System.Drawing.Point(12, 400)
         Me.Button20.Name = "Button20"
         Me.Button20.Size = New System.Drawing.Size(130, 25)
         Me.Button20.TabIndex = 37
@@ -1871,7 +1871,7 @@ Partial Class Form1
         'Button27
         '
         Me.Button27.Enabled = False
-        Me.Button27.Location = New System.Drawing.Point(150, 360)
+        Me.Button27.Location = New System.Drawing.Point(150, 400)
         Me.Button27.Name = "Button27"
         Me.Button27.Size = New System.Drawing.Size(130, 25)
         Me.Button27.TabIndex = 38
@@ -1880,9 +1880,9 @@ Partial Class Form1
         '
         'RichTextBox1
         '
-        Me.RichTextBox1.Location = New System.Drawing.Point(12, 390)
+        Me.RichTextBox1.Location = New System.Drawing.Point(12, 430)
         Me.RichTextBox1.Name = "RichTextBox1"
-        Me.RichTextBox1.Size = New System.Drawing.Size(868, 150)
+        Me.RichTextBox1.Size = New System.Drawing.Size(868, 110)
         Me.RichTextBox1.TabIndex = 39
         Me.RichTextBox1.Text = ""
         '
