@@ -362,10 +362,9 @@ Partial Public Class Form1
         dosya.Title = "Open PAR scenario file"
         dosya.ShowDialog(Me)
 
-        ' Any exception is swallowed, including the one for an empty file name after Cancel. No
-        ' message is shown.
+        ' An exception is shown, except the one for an empty file name after Cancel.
         Try
-            dosya.OpenFile()
+            dosya.OpenFile().Close()
             bos = File.OpenText(dosya.FileName)
 
             ' Assigning Rtf requires RTF markup; a plain comma list in the file would be rejected
@@ -373,6 +372,9 @@ Partial Public Class Form1
             RichTextBox1.Rtf = bos.ReadToEnd()
 
         Catch ex1 As Exception
+            If dosya.FileName <> "" Then MsgBox(ex1.Message)
+        Finally
+            If bos IsNot Nothing Then bos.Close()
         End Try
 
         RichTextBox1.Update()
@@ -384,7 +386,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button44_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim address As Integer
-        Dim bos As Byte
+        Dim bos As Integer
         Dim i As Integer
         Dim slice As String
         Dim meddelande As String
@@ -408,7 +410,7 @@ Partial Public Class Form1
         ReDim Preserve a(i)
         address = 0
 
-        VProgressBar1.Maximum = a.Length - 1
+        VProgressBar1.Maximum = Math.Max(a.Length - 1, 0)
         VProgressBar1.Minimum = 0
         For bos = 0 To a.Length - 1
             VProgressBar1.Value = bos
@@ -461,17 +463,19 @@ Partial Public Class Form1
         dosya2.ShowDialog(Me)
 
         Try
-            ' AppendText adds to the end of an existing file rather than replacing it. A cancelled
-            ' dialog gives an empty name, and the exception is swallowed, so nothing is saved.
-            f3 = File.AppendText(dosya2.FileName)
+            ' CreateText replaces an existing file. A cancelled dialog gives an empty name, and
+            ' nothing is saved; any other failure is shown.
+            f3 = File.CreateText(dosya2.FileName)
 
             ' The Rtf form is written so that Button45_Click can load it back through
             ' RichTextBox1.Rtf.
             f3.Write(RichTextBox1.Rtf)
 
             f3.Flush()
+            f3.Close()
 
         Catch ex3 As Exception
+            If dosya2.FileName <> "" Then MsgBox(ex3.Message)
         End Try
     End Sub
 

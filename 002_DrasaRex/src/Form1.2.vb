@@ -326,7 +326,7 @@ Err_Handler:
             NumericUpDown5.Enabled = False
             DateTimePicker1.Update()
             DateTimePicker2.Update()
-            NumericUpDown5.UpButton()
+            NumericUpDown5.Update()
             Label107.Text = "Yes"
             Label107.Update()
         End If
@@ -482,11 +482,9 @@ Err_Handler:
         ' Repaints now, because the UI thread stops processing messages until the reply is
         ' complete.
         Me.Refresh()
-        ' aa(0) starts at 0, so the loop reads at least one byte. It spins on BytesToRead until
-        ' data arrives, so the 10000 ms ReadTimeout never applies to this wait.
+        ' aa(0) starts at 0, so the loop reads at least one byte. Read waits for each byte for
+        ' at most the 10000 ms ReadTimeout, then fails into Err_Handler.
         Do Until aa(0) = 26
-            Do Until SerialPort1.BytesToRead > 0
-            Loop
             SerialPort1.Read(aa, 0, 1)
 
             rx = rx & System.Text.Encoding.ASCII.GetString(aa, 0, 1)
@@ -501,9 +499,11 @@ Err_Handler:
 
         Exit Sub
 Err_Handler:
-        ' Any failure closes the port and shows a message, so callers continue with whatever rx
-        ' held.
+        ' Any failure empties rx, closes the port and shows a message. A port already closed by
+        ' an earlier failure is not reported again, so callers go on with the empty reply.
         Err.Clear()
+        rx = ""
+        If Not SerialPort1.IsOpen Then Exit Sub
         disconnect()
         TSL2.Text = "Disconnected."
         MsgBox("Connection attempt error.", MsgBoxStyle.Critical, "Transmission error.")

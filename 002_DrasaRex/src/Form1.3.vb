@@ -16,9 +16,8 @@ Partial Public Class Form1
         End If
         'read flash to array and calculate crc16 for firmware!
         Dim flash_ser(1024) As String
-        ' The image plus its padding must fit in these 64001 bytes, or the read or the fill runs
-        ' past the end of the array.
-        Dim array_read(64000) As Byte
+        ' array_read holds the whole image and up to 128 bytes of padding after it.
+        Dim array_read(FileLen(str_filename) + 128) As Byte
         Dim array_write(64000) As Byte
         Dim array_check() As Byte
         Dim array_send(128) As Byte
@@ -86,10 +85,13 @@ Partial Public Class Form1
             pause(1000)
             RTB1.Text = RTB1.Text & "Sending RESET request to communication port... " & SerialPort1.PortName & Chr(13)
             RTB1.Refresh()
-            ' This waits with no timeout. It returns only once rx equals exactly "Resetting...".
+            ' Reads the lamp's replies until one is exactly "Resetting...". A lamp that stays
+            ' silent ends the wait through write's read timeout, which closes the port.
             write("#100" & vbCr)
-            Do
-            Loop Until rx = "Resetting..."
+            Do Until rx = "Resetting..." Or Not SerialPort1.IsOpen
+                write("")
+            Loop
+            If Not SerialPort1.IsOpen Then Exit Sub
             RTB1.Text = RTB1.Text & "Lamp resetted, firmware update in progress... Used file - " & str_filename & "  Please wait..." & Chr(13)
             RTB1.Refresh()
         Else
@@ -135,15 +137,14 @@ flash_send:
             Exit Sub
         End If
         ReDim arrcheck(0)
-        ' This is the sequence byte. CByte throws once sendchk passes 255, so an image can have at
-        ' most 255 packets (32640 bytes).
-        arrcheck(0) = CByte(sendchk)
+        ' This is the sequence byte: sendchk modulo 256, so packet 256 is numbered 0.
+        arrcheck(0) = CByte(sendchk Mod 256)
         SerialPort1.Write(arrcheck, 0, 1)
         asendh = sector * 128
         ssend = asendh - 128
         ' This is the one's complement of the sequence byte. Example: sequence 3 is followed by
         ' 252.
-        asend = 255 - sendchk
+        asend = 255 - sendchk Mod 256
         ReDim arrcheck(0)
         arrcheck(0) = CByte(asend)
         SerialPort1.Write(arrcheck, 0, 1)
@@ -178,10 +179,8 @@ flash_send:
         chkcrc = 0
         'bayt.. de handshake elektiryazdiq 
 
-        Do
-        Loop Until SerialPort1.BytesToRead > 0
-        ' Only 6 (ACK) moves on to the next packet. Any other reply aborts and closes the port,
-        ' with no resend.
+        ' ReadByte waits for the reply for at most the port's ReadTimeout. Only 6 (ACK) moves on
+        ' to the next packet. Any other reply aborts and closes the port, with no resend.
         errf = SerialPort1.ReadByte
         If errf = 6 Then
             k = 1

@@ -89,8 +89,8 @@ Partial Public Class Form1
         ' With nothing selected it is "-1", which matches no block. In that case only address 968
         ' is written and the channel outputs keep their old values.
         Label100.Text = ComboBox4.SelectedIndex
-        ' This write to address 968 comes after the CheckBox18 value written above, so it is the
-        ' one sent last.
+        ' This write to address 968 comes after the CheckBox18 value written above and replaces
+        ' it; the second preset below replaces it in turn.
         write("#2" + vbCr & 968 & vbCr & ComboBox4.SelectedIndex & vbCr)
         ' Every preset writes the same eight channel addresses, 902 to 916 in steps of 2. Each
         ' value is a percentage from 0 to 100. Preset 0 turns on only 904, 906 and 912.
@@ -356,7 +356,7 @@ Partial Public Class Form1
             ' The second preset is picked from ComboBox6's index. Only "0" to "5" have a block, so
             ' any other index writes nothing below except address 968.
             Label119.Text = ComboBox6.SelectedIndex
-            write("#2" + vbCr & 968 & vbCr & ComboBox4.SelectedIndex & vbCr)
+            write("#2" + vbCr & 968 & vbCr & ComboBox6.SelectedIndex & vbCr)
             ' Presets 0 and 5 send identical values.
             If Label119.Text = "0" Then
                 write("#2" + vbCr & 906 & vbCr & 70 & vbCr)

@@ -44,10 +44,12 @@ Partial Public Class Form1
 
         Dim fazackaobliczenia = Date.Today - DateTimePicker5.Value
         ' Adding 29 before the second Mod keeps the result in 0 to 28 even when the picked date
-        ' lies after today and Days is negative. Example: 31 days gives 2, and -3 days gives 26.
+        ' lies after today and Days is negative; 0 is then day 29. Example: 31 days gives 2, -3
+        ' days gives 26 and 29 days gives 29.
         Dim Daymoon As Byte = CByte((fazackaobliczenia.Days Mod 29 + 29) Mod 29)
 
         Daymoon = Daymoon Mod 29
+        If Daymoon = 0 Then Daymoon = 29
         Label52.Text = CStr(DateTimePicker5.Value)
         Label52.Update()
         Label53.Text = CStr(fazackaobliczenia.Days)
@@ -57,8 +59,7 @@ Partial Public Class Form1
         Label55.Update()
         Dim tekstNaLiscie As String
         tekstNaLiscie = CStr(Daymoon)
-        ' Daymoon is 0 to 28 here, so Case 29 is never reached and a 0 matches no case, leaving
-        ' the previous image in place.
+        ' Daymoon is 1 to 29 here, so every day has its image.
         Select Case tekstNaLiscie
             Case CStr(1)
                 PictureBox2.Image = Global.My.Resources._1
@@ -134,8 +135,7 @@ Partial Public Class Form1
 
         PictureBox2.Update()
 
-        ' These blocks replace the day count put in Label53 above with a phase name; for Daymoon 0
-        ' none applies and the count stays shown.
+        ' These blocks replace the day count put in Label53 above with a phase name.
         If (Daymoon = 1 Or Daymoon = 2 Or Daymoon = 3 Or Daymoon = 27 Or Daymoon = 28 Or Daymoon = 29) Then
             Dim strphase = "Full moon"
             Label53.Text = strphase
@@ -299,8 +299,12 @@ Partial Public Class Form1
             write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
 
         Next
+        ' The three values after the table go to the next addresses, 832, 834 and 836.
+        i = i + 2
         write("#2" & vbCr & CStr(i) & vbCr & CStr(600) & vbCr)
+        i = i + 2
         write("#2" & vbCr & CStr(i) & vbCr & CStr(900) & vbCr)
+        i = i + 2
         write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
         RTB1.Text = RTB1.Text & "Setting BT name, please wait..." & Chr(13)
         RTB1.Refresh()
@@ -335,7 +339,7 @@ Partial Public Class Form1
         write("#2" & vbCr & CStr(944) & vbCr & "1" & vbCr)
 
         write("#2" & vbCr & CStr(990) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(994) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & CStr(992) & vbCr & "0" & vbCr)
         write("#2" & vbCr & CStr(994) & vbCr & "0" & vbCr)
         write("#2" & vbCr & CStr(996) & vbCr & "0" & vbCr)
         write("#2" & vbCr & CStr(998) & vbCr & "0" & vbCr)
@@ -491,9 +495,10 @@ Partial Public Class Form1
 
         statustx()
         write("#202" & vbCr)
-        ' The loop body never touches rx, so it exits only once rx equals "Resetting..." exactly;
-        ' until then this click handler holds the UI thread and the form stops responding.
-        Do Until rx = "Resetting..."
+        ' Reads the lamp's replies until one is exactly "Resetting...". A lamp that stays silent
+        ' ends the wait through write's read timeout, which closes the port.
+        Do Until rx = "Resetting..." Or Not SerialPort1.IsOpen
+            write("")
         Loop
 
     End Sub
@@ -559,7 +564,7 @@ Partial Public Class Form1
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Enabled = True
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
         End If
 
     End Sub
@@ -607,7 +612,7 @@ Partial Public Class Form1
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Enabled = True
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
         End If
 
     End Sub

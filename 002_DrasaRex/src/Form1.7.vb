@@ -104,13 +104,15 @@ Partial Public Class Form1
         objSaveFileDialog.ShowDialog(Me)
         Try
             ' The scenario is stored as RichTextBox RTF, which Button20_Click loads back through
-            ' the Rtf property. A cancelled dialog leaves FileName empty; the exception that
-            ' follows is caught and nothing is written.
-            objWriter = File.AppendText(objSaveFileDialog.FileName)
+            ' the Rtf property; it replaces an existing file. A cancelled dialog leaves FileName
+            ' empty; the exception that follows is caught and nothing is written. Any other
+            ' failure is shown.
+            objWriter = File.CreateText(objSaveFileDialog.FileName)
             objWriter.Write(RichTextBox1.Rtf)
             objWriter.Flush()
             objWriter.Close()
         Catch ex As System.Exception
+            If objSaveFileDialog.FileName <> "" Then MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -129,14 +131,16 @@ Partial Public Class Form1
         objOpenFile.ShowDialog(Me)
 
         Try
-            ' Opening and closing the chosen file first makes a bad choice throw into the empty
-            ' Catch. RichTextBox1 was cleared above, so a cancelled dialog or a file that is not
-            ' valid RTF leaves it empty.
+            ' Opening and closing the chosen file first makes a bad choice throw into the Catch.
+            ' RichTextBox1 was cleared above, so a cancelled dialog or a file that is not valid
+            ' RTF leaves it empty; the latter is reported.
             objOpenFile.OpenFile().Close()
             objReader = File.OpenText(objOpenFile.FileName)
             RichTextBox1.Rtf = objReader.ReadToEnd
-            objReader.Close()
         Catch ex As System.Exception
+            If objOpenFile.FileName <> "" Then MsgBox(ex.Message)
+        Finally
+            If objReader IsNot Nothing Then objReader.Close()
         End Try
         RichTextBox1.Update()
 
@@ -192,11 +196,10 @@ Partial Public Class Form1
         Next
         ReDim Preserve ArrPrice(e1) ' once the looping is complete redim the array to remove all other null elements
 
-        ' i is a Byte, so the index runs 0–255; the 161 values of a full read fit in that range.
-        Dim i As Byte
+        Dim i As Integer
         Ad = 0
 
-        VProgressBar1.Maximum = ArrPrice.Length - 1
+        VProgressBar1.Maximum = Math.Max(ArrPrice.Length - 1, 0)
         VProgressBar1.Minimum = 0
 
         For i = 0 To ArrPrice.Length - 1 'this loop outputs the changed array
@@ -526,7 +529,7 @@ Partial Public Class Form1
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Enabled = True
             Chart1.ChartAreas("ChartArea1").AxisX.MinorGrid.Interval = 180
             Chart1.ChartAreas("ChartArea1").AxisX.MajorGrid.Interval = 720
-            Chart1.ChartAreas("ChartArea1").AxisX.Name = " Day"
+            Chart1.ChartAreas("ChartArea1").AxisX.Title = " Day"
 
         End If
     End Sub

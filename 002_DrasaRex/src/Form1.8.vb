@@ -14,9 +14,8 @@ Partial Public Class Form1
     Private Sub Button40_Click(sender As Object, e As EventArgs) Handles Button40.Click
         Dim aa, ba, ca, da, fa As Byte
 
-        ' The level is taken from rx as soon as write returns, so rx must already hold the
-        ' device's reply to this request by then. If it still holds an earlier reply, that value
-        ' lands on this slider instead.
+        ' The level is taken from rx as soon as write returns, which holds the device's reply to
+        ' this request, or is empty after a failed exchange.
         write("#1" & vbCr & 906 & vbCr)
         ' Val returns a Double, and assigning it to a Byte rounds and narrows it. A reply of
         ' "12.5" becomes 12, because halves go to the even neighbour. A reply with no leading
@@ -24,9 +23,8 @@ Partial Public Class Form1
         ' after this one are then never read.
         fa = Val(rx)
         Label1.Text = fa
-        ' Only sliders 6, 4 and 9 have handlers that redraw the chart. Sliders set later in this
-        ' method do not trigger a redraw, so the chart shows their values from the last time one
-        ' of those three changed.
+        ' Each slider's ValueChanged handler redraws the chart from all eight sliders, so the
+        ' last slider that changes here leaves it drawn from the levels just read.
         VTrackBar6.Value = fa
         ' Update paints the label immediately. This handler holds the UI thread through every
         ' exchange with the device, so without it the labels would repaint only after the last
@@ -58,15 +56,15 @@ Partial Public Class Form1
         Dim u As Byte = Val(rx)
         Label38.Text = u
         VTrackBar2.Value = u
-        Label23.Update()
-        VTrackBar5.Update()
+        Label38.Update()
+        VTrackBar2.Update()
 
         write("#1" & vbCr & 914 & vbCr)
         aa = Val(rx)
         Label40.Text = aa
         VTrackBar7.Value = aa
-        Label23.Update()
-        VTrackBar5.Update()
+        Label40.Update()
+        VTrackBar7.Update()
 
         write("#1" & vbCr & 916 & vbCr)
         ba = Val(rx)
@@ -79,8 +77,8 @@ Partial Public Class Form1
         Dim va As Byte = Val(rx)
         Label37.Text = va
         VTrackBar10.Value = va
-        Label23.Update()
-        VTrackBar5.Update()
+        Label37.Update()
+        VTrackBar10.Update()
     End Sub
 
     ''' <summary>

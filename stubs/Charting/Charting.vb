@@ -17,7 +17,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Class
 
     Public Class Axis
-        Public Property Name As String
         Public Property Title As String = ""
         Public Property Minimum As Double = Double.NaN
         Public Property Maximum As Double = Double.NaN

@@ -109,8 +109,8 @@ Public Class Lamp
 
     ''' <summary>
     ''' XMODEM receive: one NAK asks for block 1; further "{" bytes before it are ignored. Each
-    ''' block is SOH, its number, the number's complement, 128 bytes and their sum mod 256, and is
-    ''' answered ACK when whole and NAK otherwise. EOT ends the upload.
+    ''' block is SOH, its number mod 256, the number's complement, 128 bytes and their sum mod
+    ''' 256, and is answered ACK when whole and NAK otherwise. EOT ends the upload.
     ''' </summary>
     Private Sub ReceiveFirmware()
         port.Write({NAK}, 0, 1)
@@ -128,7 +128,7 @@ Public Class Lamp
             For i = 2 To 129
                 sum += block(i)
             Next
-            If block(0) = expected AndAlso block(1) = 255 - block(0) AndAlso block(130) = sum Mod 256 Then
+            If block(0) = expected Mod 256 AndAlso block(1) = 255 - block(0) AndAlso block(130) = sum Mod 256 Then
                 image.AddRange(block.Skip(2).Take(128))
                 expected += 1
                 port.Write({ACK}, 0, 1)

@@ -23,15 +23,21 @@ Public Module Harness
         End Get
     End Property
 
-    Private Sub StartLink()
+    ''' <summary>A serial cable: socat's pty pair, linked at the two paths.</summary>
+    Public Function Cable(end1 As String, end2 As String) As Process
         Directory.CreateDirectory(folder)
-        socat = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & ProgramPort & " pty,raw,echo=0,link=" & Path.Combine(folder, "lamp")) With {.UseShellExecute = False})
-        ' Ending the link ends the lamp's read, so that the test domain can unload.
-        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() socat.Kill()
+        Dim link As Process = Process.Start(New ProcessStartInfo("socat", "pty,raw,echo=0,link=" & end1 & " pty,raw,echo=0,link=" & end2) With {.UseShellExecute = False})
         For i = 1 To 50
-            If File.Exists(ProgramPort) AndAlso File.Exists(Path.Combine(folder, "lamp")) Then Exit For
+            If File.Exists(end1) AndAlso File.Exists(end2) Then Exit For
             Thread.Sleep(100)
         Next
+        Return link
+    End Function
+
+    Private Sub StartLink()
+        socat = Cable(ProgramPort, Path.Combine(folder, "lamp"))
+        ' Ending the link ends the lamp's read, so that the test domain can unload.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() socat.Kill()
         lampInstance = New Lamp(Path.Combine(folder, "lamp"))
         Dim runner As New Thread(AddressOf lampInstance.Run) With {.IsBackground = True}
         runner.Start()

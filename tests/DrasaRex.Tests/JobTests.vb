@@ -40,6 +40,7 @@ Public Class JobTests
         SetMemory(22, "1")
         SetMemory(1040, "12")
         SetMemory(14, "1")
+        SetMemory(948, "1")
         Click(form.Button2)
         Assert.Contains("Connected and settings refreshed", form.RTB1.Text)
         Assert.Equal(21, form.frmver)
@@ -210,6 +211,11 @@ Public Class JobTests
         Assert.Equal("5,,6,7,", form.RichTextBox1.Text.TrimEnd())
         Click(form.Button27)
         Assert.Equal({"#2 32 5", "#2 34 6", "#2 36 7"}, Received().Where(Function(c) c.StartsWith("#2 ")).Take(3))
+
+        Dim sent As Integer = Received().Count
+        form.RichTextBox1.Clear()
+        Click(form.Button27)
+        Assert.Equal(sent, Received().Count)
     End Sub
 
     <Fact>
@@ -226,6 +232,7 @@ Public Class JobTests
         Dim form As Form1 = Connected()
         Click(form.Button1)
         Assert.Equal({"660", "960", "7200", "30", "0", "100", "100"}, {4, 6, 18, 920, 32, 36, 830}.Select(AddressOf Memory))
+        Assert.Equal({"600", "900", "100", "0"}, {832, 834, 836, 992}.Select(AddressOf Memory))
         Assert.Contains("#87 Metis HyperionR2", Received())
         Assert.Contains("Done. Please restart", form.RTB1.Text)
     End Sub
@@ -247,6 +254,9 @@ Public Class JobTests
         Assert.Equal(image.Concat(Enumerable.Repeat(CByte(26), 128)), TheLamp.Firmware)
         Assert.Equal("1", Memory(2))
         Assert.Contains("Firmware updated", form.RTB1.Text)
+
+        image = UploadFirmware(form, 65000)
+        Assert.Equal(image.Concat(Enumerable.Repeat(CByte(26), 24)), TheLamp.Firmware)
     End Sub
 
     <Fact>

@@ -37,7 +37,7 @@ Public Class RuleTests
     <InlineData(15, "15", "New moon")>
     <InlineData(5, "5", "I quarter")>
     <InlineData(-3, "26", "II quarter")>
-    <InlineData(29, "0", "29")>
+    <InlineData(29, "29", "Full moon")>
     Public Sub MoonDayAndPhaseName(daysAgo As Integer, moonDay As String, phase As String)
         Dim form As Form1 = Connected()
         form.DateTimePicker5.Value = Date.Today.AddDays(-daysAgo)
@@ -77,7 +77,26 @@ Public Class RuleTests
         form.ComboBox6.SelectedIndex = 4
         Click(form.Button18)
         Assert.Equal({"90", "90", "40", "95", "100"}, {904, 906, 912, 914, 916}.Select(AddressOf Memory))
-        Assert.Equal({"50", "900", "1260", "7200", "19"}, {8, 4, 6, 18, 968}.Select(AddressOf Memory))
+        Assert.Equal({"50", "900", "1260", "7200", "4"}, {8, 4, 6, 18, 968}.Select(AddressOf Memory))
+    End Sub
+
+    <Fact>
+    Public Sub SilentLampIsReportedOnceAndNoCommandWaitsOnIt()
+        Dim silent As String = ProgramPort & "-silent"
+        Dim link As Process = Cable(silent, silent & "-end")
+        Try
+            Dim form As Form1 = NewForm()
+            form.ComboBox1.Text = silent
+            Dim shown = WithDialogs(Sub()
+                                        Click(form.Button49)
+                                        Click(form.Button40)
+                                        Click(form.Button12)
+                                    End Sub, Sub(dialog) Press(dialog, "OK"))
+            Assert.Equal({"Connection attempt error."}, shown)
+            Assert.False(form.SerialPort1.IsOpen)
+        Finally
+            link.Kill()
+        End Try
     End Sub
 
     <Fact>
