@@ -19,7 +19,7 @@ socat pty,raw,echo=0,link="$link/program" pty,raw,echo=0,link="$link/lamp" & pid
 while [ ! -e "$link/lamp" ]; do sleep 0.1; done
 export MONO_IOMAP=all LD_PRELOAD="$root/stubs/Lamp/ptyserial.so"
 mono "$root/stubs/Lamp/bin/Debug/net48/Lamp.exe" "$link/lamp" --save "$link" "$@" & pids+=($!)
-app="$root/002_DrasaRex/src/bin/Debug/net48"
+app="$root/DrasaRex/bin/Debug/net48"
 ini="$app/PSLLC.ini"
 if grep -q '^Comportname=' "$ini" 2>/dev/null; then
     sed -i "s|^Comportname=.*|Comportname=$link/program|" "$ini"
