@@ -39,12 +39,12 @@ Partial Public Class Form1
         ' 2, leaving a remainder of -56.
         flash_modulo = CLng(flash_size / 128)
         Dim fill_flash As Long
-        fill_flash = CLng(flash_size - flash_modulo * 128)
+        fill_flash = flash_size - flash_modulo * 128
         ' A negative remainder means the division rounded up. Stepping back one packet gives the
         ' real remainder: for 200 bytes, 1 packet and 72 bytes over.
         If fill_flash < 0 Then
             flash_modulo = flash_modulo - 1
-            fill_flash = CLng(flash_size - flash_modulo * 128)
+            fill_flash = flash_size - flash_modulo * 128
         End If
         ' This is the pad length to the next 128-byte boundary. Examples: 200 bytes becomes 256,
         ' and 300 becomes 384. An exact multiple still gets 128 bytes of pad, so 256 bytes becomes
@@ -154,7 +154,7 @@ flash_send:
         ' Packet n carries bytes (n-1)*128 through n*128-1. Example: packet 3 is bytes 256 to 383.
         For i = ssend To asendh - 1
             ReDim arrcheck(0)
-            arrcheck(0) = CByte(array_read(i))
+            arrcheck(0) = array_read(i)
             SerialPort1.Write(arrcheck, 0, 1)
             chkcrc = chkcrc + array_read(i)
             'calculate checksumm....
@@ -163,13 +163,10 @@ flash_send:
             VProgressBar1a.Value = CInt(i)
             VProgressBar1a.Update()
         Next i
-        Dim str1 As String
         ' GetBytes is little-endian, so byte 0 is the sum modulo 256. Example: a sum of 1000 sends
         ' 232.
         array_check = BitConverter.GetBytes(chkcrc)
-        'need to convert to "long"
-        str1 = array_check(0).ToString()
-        chkcrc = CLng(Val(str1))
+        chkcrc = array_check(0)
         'we have found our checksumm.
         'we need to check CRC from lamp and if OK, we will send packet again with
         '1 header..
@@ -289,10 +286,8 @@ flash_send:
 
             ' The next row should start one minute after this row ends, in minutes from midnight.
             ' Example: an end time of 07:30 is 450, so the next row starts at 451.
-            tm = 60 * CInt(DateTimePicker7.Value.Hour) + (DateTimePicker7.Value.Minute)
-            Dim tms As String
-            tms = CStr(tm + 1)
-            convert_int_time(CInt(tms))
+            tm = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
+            convert_int_time(tm + 1)
             Dim stime As String
             stime = str_time
             ' An end time of 23:59 gives 1440. The resulting "24:00" wraps to "00:00".
@@ -455,7 +450,7 @@ flash_send:
         Dim bytei As Byte
         Dim StrNew As String
         ListBox1.Items.Clear()
-        For bytei = CByte(1) To CByte(40)
+        For bytei = 1 To 40
             StrNew = Format(bytei, "00") & "   "
             StrNew = StrNew & "00:00" & "   " & "23:59" & "   "
             StrNew = StrNew & Format(100, "000") & "   "
@@ -475,8 +470,8 @@ flash_send:
         Dim tm As Integer
         Dim StrNew As String
         Dim ist As Byte
-        For ist = CByte(0) To CByte(39)
-            VProgressBar1.Value = CInt(ist)
+        For ist = 0 To 39
+            VProgressBar1.Value = ist
             VProgressBar1.Update()
             'Algorithm is:
             '1 byte = 20 byte for 1 line. Line 0 - from 32 byte, line 1 - from 52 byte.
@@ -485,12 +480,12 @@ flash_send:
             DateTimePicker6.Text = Mid(StrNew, 6, 5)
             ' The time pickers and NumericUpDowns convert the row text into numbers. A value
             ' outside a control's Minimum or Maximum throws here.
-            tm = 60 * CInt(DateTimePicker6.Value.Hour) + CInt(DateTimePicker6.Value.Minute)
+            tm = 60 * DateTimePicker6.Value.Hour + DateTimePicker6.Value.Minute
             data_to_write = ist * &H14 'Multiplication of 20
             data_to_write = data_to_write + &H20 'shift on 32 bytes.
             write("#2" & Chr(13) & data_to_write & Chr(13) & tm & Chr(13))
             DateTimePicker7.Text = Mid(StrNew, 14, 5)
-            tm = 60 * CInt(DateTimePicker7.Value.Hour) + CInt(DateTimePicker7.Value.Minute)
+            tm = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
             data_to_write = data_to_write + 2
             write("#2" & Chr(13) & data_to_write & Chr(13) & tm & Chr(13)) 'Duration time start
             NumericUpDown4.Value = CDec(Val(Mid(StrNew, 22, 3)))

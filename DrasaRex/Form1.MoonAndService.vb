@@ -24,21 +24,21 @@ Partial Public Class Form1
         ' The date goes out as whole days counted from 31 Dec 1999, so 1 Jan 2000 sends 1 and 1
         ' Feb 2000 sends 32; Days drops the time of day held in the picker. Button4 decodes this
         ' with AddDays(value - 1), so both sides must change together.
-        write("#2" & vbCr & CStr(12) & vbCr & CStr(DateTimePicker5.Value.Subtract(New Date(2000, 1, 1).AddDays(-1)).Days) & vbCr)
-        write("#2" & vbCr & CStr(16) & vbCr & NumericUpDown2.Value & vbCr)
+        write("#2" & vbCr & 12 & vbCr & DateTimePicker5.Value.Subtract(New Date(2000, 1, 1).AddDays(-1)).Days & vbCr)
+        write("#2" & vbCr & 16 & vbCr & NumericUpDown2.Value & vbCr)
 
         If (CheckBox7.Checked = True) Then
-            write("#2" & vbCr & CStr(14) & vbCr & "1" & vbCr)
+            write("#2" & vbCr & 14 & vbCr & "1" & vbCr)
 
         Else
-            write("#2" & vbCr & CStr(14) & vbCr & "0" & vbCr)
+            write("#2" & vbCr & 14 & vbCr & "0" & vbCr)
         End If
 
 
         If (CheckBox2.Checked = True) Then
-            write("#2" & vbCr & CStr(932) & vbCr & "1" & vbCr)
+            write("#2" & vbCr & 932 & vbCr & "1" & vbCr)
         Else
-            write("#2" & vbCr & CStr(932) & vbCr & "0" & vbCr)
+            write("#2" & vbCr & 932 & vbCr & "0" & vbCr)
         End If
 
 
@@ -57,78 +57,76 @@ Partial Public Class Form1
         Label55.Text = CStr(Daymoon)
 
         Label55.Update()
-        Dim tekstNaLiscie As String
-        tekstNaLiscie = CStr(Daymoon)
         ' Daymoon is 1 to 29 here, so every day has its image.
-        Select Case tekstNaLiscie
-            Case CStr(1)
+        Select Case Daymoon
+            Case 1
                 PictureBox2.Image = Global.My.Resources._1
 
-            Case CStr(2)
+            Case 2
                 PictureBox2.Image = Global.My.Resources._2
-            Case CStr(3)
+            Case 3
                 PictureBox2.Image = Global.My.Resources._3
-            Case CStr(4)
+            Case 4
                 PictureBox2.Image = Global.My.Resources._4
 
-            Case CStr(5)
+            Case 5
                 PictureBox2.Image = Global.My.Resources._5
-            Case CStr(6)
+            Case 6
                 PictureBox2.Image = Global.My.Resources._6
-            Case CStr(7)
+            Case 7
                 PictureBox2.Image = Global.My.Resources._7
-            Case CStr(8)
+            Case 8
                 PictureBox2.Image = Global.My.Resources._8
 
-            Case CStr(9)
+            Case 9
                 PictureBox2.Image = Global.My.Resources._9
-            Case CStr(10)
+            Case 10
                 PictureBox2.Image = Global.My.Resources._10
-            Case CStr(11)
+            Case 11
                 PictureBox2.Image = Global.My.Resources._11
-            Case CStr(12)
+            Case 12
                 PictureBox2.Image = Global.My.Resources._12
 
 
-            Case CStr(13)
+            Case 13
                 PictureBox2.Image = Global.My.Resources._13
-            Case CStr(14)
+            Case 14
                 PictureBox2.Image = Global.My.Resources._14
-            Case CStr(15)
+            Case 15
                 PictureBox2.Image = Global.My.Resources._15
-            Case CStr(16)
+            Case 16
                 PictureBox2.Image = Global.My.Resources._16
 
 
-            Case CStr(17)
+            Case 17
                 PictureBox2.Image = Global.My.Resources._17
-            Case CStr(18)
+            Case 18
                 PictureBox2.Image = Global.My.Resources._18
-            Case CStr(19)
+            Case 19
                 PictureBox2.Image = Global.My.Resources._19
-            Case CStr(20)
+            Case 20
                 PictureBox2.Image = Global.My.Resources._20
 
 
-            Case CStr(21)
+            Case 21
                 PictureBox2.Image = Global.My.Resources._21
-            Case CStr(22)
+            Case 22
                 PictureBox2.Image = Global.My.Resources._22
-            Case CStr(23)
+            Case 23
                 PictureBox2.Image = Global.My.Resources._23
-            Case CStr(24)
+            Case 24
                 PictureBox2.Image = Global.My.Resources._24
 
 
-            Case CStr(25)
+            Case 25
                 PictureBox2.Image = Global.My.Resources._25
-            Case CStr(26)
+            Case 26
                 PictureBox2.Image = Global.My.Resources._26
-            Case CStr(27)
+            Case 27
                 PictureBox2.Image = Global.My.Resources._27
-            Case CStr(28)
+            Case 28
                 PictureBox2.Image = Global.My.Resources._28
-            Case CStr(29)
+            Case 29
                 PictureBox2.Image = Global.My.Resources._29
         End Select
 
@@ -137,30 +135,26 @@ Partial Public Class Form1
 
         ' These blocks replace the day count put in Label53 above with a phase name.
         If (Daymoon = 1 Or Daymoon = 2 Or Daymoon = 3 Or Daymoon = 27 Or Daymoon = 28 Or Daymoon = 29) Then
-            Dim strphase = "Full moon"
-            Label53.Text = strphase
+            Label53.Text = "Full moon"
             Label53.Update()
         End If
         If (Daymoon = 14 Or Daymoon = 15 Or Daymoon = 16) Then
-            Dim strphase = "New moon"
-            Label53.Text = strphase
+            Label53.Text = "New moon"
             Label53.Update()
         End If
 
         If (Daymoon = 4 Or Daymoon = 5 Or Daymoon = 6 Or Daymoon = 7 Or Daymoon = 8 Or Daymoon = 9 Or Daymoon = 10 Or Daymoon = 11 Or Daymoon = 12 Or Daymoon = 13) Then
-            Dim strphase = "I quarter"
-            Label53.Text = strphase
+            Label53.Text = "I quarter"
             Label53.Update()
         End If
         If (Daymoon = 17 Or Daymoon = 18 Or Daymoon = 19 Or Daymoon = 20 Or Daymoon = 21 Or Daymoon = 22 Or Daymoon = 23 Or Daymoon = 24 Or Daymoon = 25 Or Daymoon = 26) Then
-            Dim strphase = "II quarter"
-            Label53.Text = strphase
+            Label53.Text = "II quarter"
             Label53.Update()
         End If
         If CheckBox31.Checked = True Then 'linear to decimal
-            write("#2" & vbCr & CStr(1034) & vbCr & 1 & vbCr)
+            write("#2" & vbCr & 1034 & vbCr & 1 & vbCr)
         Else
-            write("#2" & vbCr & CStr(1034) & vbCr & 0 & vbCr)
+            write("#2" & vbCr & 1034 & vbCr & 0 & vbCr)
         End If
         statusrx()
 
@@ -191,18 +185,18 @@ Partial Public Class Form1
 
         ' The year goes out as an offset from 2000, so 2024 sends 24. yr to sd are used as they
         ' stand; this method does not set them.
-        write("#3" & vbCr & CStr(yr - 2000) & vbCr & CStr(mh) & vbCr & CStr(dy) & vbCr & CStr(hr) & vbCr & CStr(mt) & vbCr & CStr(sd) & vbCr)
+        write("#3" & vbCr & yr - 2000 & vbCr & mh & vbCr & dy & vbCr & hr & vbCr & mt & vbCr & sd & vbCr)
 
         statusrx()
 
 
         pause(1000)
         statustx()
-        write("#2" & vbCr & CStr(4) & vbCr & CStr(660) & vbCr)
+        write("#2" & vbCr & 4 & vbCr & 660 & vbCr)
 
-        write("#2" & vbCr & CStr(6) & vbCr & CStr(960) & vbCr)
+        write("#2" & vbCr & 6 & vbCr & 960 & vbCr)
 
-        write("#2" & vbCr & CStr(18) & vbCr & CStr(7200) & vbCr)
+        write("#2" & vbCr & 18 & vbCr & 7200 & vbCr)
         statusrx()
 
 
@@ -210,49 +204,49 @@ Partial Public Class Form1
         statustx()
 
 
-        write("#2" & vbCr & CStr(8) & vbCr & CStr(50) & vbCr)
+        write("#2" & vbCr & 8 & vbCr & 50 & vbCr)
 
-        write("#2" & vbCr & CStr(10) & vbCr & CStr(180) & vbCr)
+        write("#2" & vbCr & 10 & vbCr & 180 & vbCr)
 
         statusrx()
         pause(1000)
         statustx()
 
 
-        write("#2" & vbCr & CStr(12) & vbCr & CStr(3830) & vbCr)
+        write("#2" & vbCr & 12 & vbCr & 3830 & vbCr)
 
-        write("#2" & vbCr & CStr(16) & vbCr & CStr(10) & vbCr)
+        write("#2" & vbCr & 16 & vbCr & 10 & vbCr)
 
-        write("#2" & vbCr & CStr(14) & vbCr & CStr(0) & vbCr)
+        write("#2" & vbCr & 14 & vbCr & 0 & vbCr)
 
-        write("#2" & vbCr & CStr(912) & vbCr & CStr(100) & vbCr)
-        write("#2" & vbCr & CStr(914) & vbCr & CStr(100) & vbCr)
-
-
-        write("#2" & vbCr & CStr(906) & vbCr & CStr(100) & vbCr)
-        write("#2" & vbCr & CStr(908) & vbCr & CStr(100) & vbCr)
+        write("#2" & vbCr & 912 & vbCr & 100 & vbCr)
+        write("#2" & vbCr & 914 & vbCr & 100 & vbCr)
 
 
-        write("#2" & vbCr & CStr(904) & vbCr & CStr(100) & vbCr)
-        write("#2" & vbCr & CStr(902) & vbCr & CStr(100) & vbCr)
+        write("#2" & vbCr & 906 & vbCr & 100 & vbCr)
+        write("#2" & vbCr & 908 & vbCr & 100 & vbCr)
 
 
-        write("#2" & vbCr & CStr(910) & vbCr & CStr(100) & vbCr)
-        write("#2" & vbCr & CStr(916) & vbCr & CStr(100) & vbCr)
-
-        write("#2" & vbCr & CStr(30) & vbCr & CStr(0) & vbCr)
-        write("#2" & vbCr & CStr(26) & vbCr & CStr(0) & vbCr)
+        write("#2" & vbCr & 904 & vbCr & 100 & vbCr)
+        write("#2" & vbCr & 902 & vbCr & 100 & vbCr)
 
 
-        write("#2" & vbCr & CStr(28) & vbCr & CStr(0) & vbCr)
-        write("#2" & vbCr & CStr(22) & vbCr & CStr(0) & vbCr)
+        write("#2" & vbCr & 910 & vbCr & 100 & vbCr)
+        write("#2" & vbCr & 916 & vbCr & 100 & vbCr)
 
-        write("#2" & vbCr & CStr(920) & vbCr & CStr(10) & vbCr)
+        write("#2" & vbCr & 30 & vbCr & 0 & vbCr)
+        write("#2" & vbCr & 26 & vbCr & 0 & vbCr)
 
-        write("#2" & vbCr & CStr(1100) & vbCr & CStr(600) & vbCr)
+
+        write("#2" & vbCr & 28 & vbCr & 0 & vbCr)
+        write("#2" & vbCr & 22 & vbCr & 0 & vbCr)
+
+        write("#2" & vbCr & 920 & vbCr & 10 & vbCr)
+
+        write("#2" & vbCr & 1100 & vbCr & 600 & vbCr)
 
 
-        write("#2" & vbCr & CStr(1102) & vbCr & CStr(960) & vbCr)
+        write("#2" & vbCr & 1102 & vbCr & 960 & vbCr)
         statusrx()
         pause(1000)
 
@@ -275,37 +269,37 @@ Partial Public Class Form1
             ' Each pass covers a block of 20 addresses, ten writes two apart: the first two get 0
             ' and the other eight get 100. Pass 0 writes 32 to 50 and pass 39 writes 812 to 830,
             ' so i ends at 830.
-            i = CInt(z * 20)
-            i = CInt(i + 32)
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(0) & vbCr)
+            i = z * 20
+            i = i + 32
+            write("#2" & vbCr & i & vbCr & 0 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(0) & vbCr)
+            write("#2" & vbCr & i & vbCr & 0 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
 
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
             i = i + 2
-            write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & i & vbCr & 100 & vbCr)
 
         Next
         ' The three values after the table go to the next addresses, 832, 834 and 836.
         i = i + 2
-        write("#2" & vbCr & CStr(i) & vbCr & CStr(600) & vbCr)
+        write("#2" & vbCr & i & vbCr & 600 & vbCr)
         i = i + 2
-        write("#2" & vbCr & CStr(i) & vbCr & CStr(900) & vbCr)
+        write("#2" & vbCr & i & vbCr & 900 & vbCr)
         i = i + 2
-        write("#2" & vbCr & CStr(i) & vbCr & CStr(100) & vbCr)
+        write("#2" & vbCr & i & vbCr & 100 & vbCr)
         RTB1.Text = RTB1.Text & "Setting BT name, please wait..." & Chr(13)
         RTB1.Refresh()
         pause(2000)
@@ -322,41 +316,41 @@ Partial Public Class Form1
         ' Each tick rebuilds the text from txt1, so only one countdown line shows instead of 31
         ' being appended; the count runs 30 down to 0, about 31 seconds with the pauses.
         For k = 30 To 0 Step -1
-            RTB1.Text = txt1 & vbCr & "Data saving in progress. Please wait..  " & CStr(k)
+            RTB1.Text = txt1 & vbCr & "Data saving in progress. Please wait..  " & k
             RTB1.Refresh()
             pause(1000)
         Next
 
-        write("#2" & vbCr & CStr(972) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(974) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(976) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(978) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(980) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(982) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(984) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 972 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 974 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 976 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 978 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 980 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 982 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 984 & vbCr & "0" & vbCr)
 
-        write("#2" & vbCr & CStr(1200) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(944) & vbCr & "1" & vbCr)
+        write("#2" & vbCr & 1200 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 944 & vbCr & "1" & vbCr)
 
-        write("#2" & vbCr & CStr(990) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(992) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(994) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(996) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(998) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(942) & vbCr & "100" & vbCr)
+        write("#2" & vbCr & 990 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 992 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 994 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 996 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 998 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 942 & vbCr & "100" & vbCr)
 
 
-        write("#2" & vbCr & CStr(930) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 930 & vbCr & "0" & vbCr)
         ' Address 920 was given 10 earlier in this sequence; this later write of 30 is the value
         ' the sequence leaves.
-        write("#2" & vbCr & CStr(920) & vbCr & "30" & vbCr)
-        write("#2" & vbCr & CStr(948) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 920 & vbCr & "30" & vbCr)
+        write("#2" & vbCr & 948 & vbCr & "0" & vbCr)
 
-        write("#2" & vbCr & CStr(940) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 940 & vbCr & "0" & vbCr)
 
 
-        write("#2" & vbCr & CStr(22) & vbCr & "0" & vbCr)
-        write("#2" & vbCr & CStr(26) & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 22 & vbCr & "0" & vbCr)
+        write("#2" & vbCr & 26 & vbCr & "0" & vbCr)
 
 
         RTB1.Text = RTB1.Text & Chr(13) & "Done. Please restart your lamp and software.." & Chr(13)
@@ -378,11 +372,11 @@ Partial Public Class Form1
         Dim datatemp As Date
         ' Each #1 read takes its result from rx right after write returns, so a read and its use
         ' of rx must stay next to each other.
-        write("#1" & vbCr & CStr(12) & vbCr)
+        write("#1" & vbCr & 12 & vbCr)
         lintoAs = rx
-        write("#1" & vbCr & CStr(14) & vbCr)
+        write("#1" & vbCr & 14 & vbCr)
         linprogramAs = rx
-        write("#1" & vbCr & CStr(16) & vbCr)
+        write("#1" & vbCr & 16 & vbCr)
         linManoverOverrideAs = rx
 
         statusrx()
@@ -393,13 +387,13 @@ Partial Public Class Form1
         datatemp = datatemp.AddDays(NYr - 1)
         DateTimePicker5.Value = datatemp
 
-        write("#1" & vbCr & CStr(16) & vbCr)
+        write("#1" & vbCr & 16 & vbCr)
         ' Unlike Val, CDec throws on a reply that is not a number, and setting Value throws
         ' ArgumentOutOfRangeException outside the control's Minimum and Maximum.
         NumericUpDown2.Value = CDec(rx)
         NumericUpDown2.Update()
 
-        write("#1" & vbCr & CStr(14) & vbCr)
+        write("#1" & vbCr & 14 & vbCr)
         ' CByte throws OverflowException for a reply outside 0 to 255; any value other than 0 or 1
         ' leaves the check box as it was. The same holds for the two reads below.
         NDayCheck = CByte(Val(rx))
@@ -413,7 +407,7 @@ Partial Public Class Form1
             CheckBox7.Update()
         End If
 
-        write("#1" & vbCr & CStr(932) & vbCr)
+        write("#1" & vbCr & 932 & vbCr)
         NShedEnable = CByte(Val(rx))
         If NShedEnable = 1 Then
             CheckBox2.Checked = True
@@ -427,7 +421,7 @@ Partial Public Class Form1
 
         End If
 
-        write("#1" & vbCr & CStr(1034) & vbCr)
+        write("#1" & vbCr & 1034 & vbCr)
         NPrlamp = CByte(Val(rx))
 
 
@@ -485,7 +479,7 @@ Partial Public Class Form1
 
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         statustx()
-        write("#2" & vbCr & CStr(920) & vbCr & NumericUpDown3.Value & vbCr)
+        write("#2" & vbCr & 920 & vbCr & NumericUpDown3.Value & vbCr)
         statusrx()
 
     End Sub
@@ -505,7 +499,7 @@ Partial Public Class Form1
 
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles Button13.Click
         statustx()
-        write("#1" & vbCr & CStr(920) & vbCr)
+        write("#1" & vbCr & 920 & vbCr)
 
         Dim temp1 As Integer
         temp1 = CInt(Val(rx))

@@ -32,12 +32,12 @@ Partial Public Class Form1
 
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         If CheckBox1.Checked = True Then
-            write("#2" & vbCr & CStr(8) & vbCr & CStr(0) & vbCr)
+            write("#2" & vbCr & 8 & vbCr & 0 & vbCr)
         Else
-            write("#2" & vbCr & CStr(8) & vbCr & CStr(100) & vbCr)
+            write("#2" & vbCr & 8 & vbCr & 100 & vbCr)
         End If
         ' With nothing selected, SelectedIndex is -1, so "-1" is sent to address 930.
-        write("#2" & vbCr & CStr(930) & vbCr & CStr(ListBox2.SelectedIndex) & vbCr)
+        write("#2" & vbCr & 930 & vbCr & ListBox2.SelectedIndex & vbCr)
     End Sub
     Private Sub Label48_Click(sender As Object, e As EventArgs)
     End Sub
@@ -211,7 +211,7 @@ Partial Public Class Form1
             ' at 352. These are the same even addresses Button19_Click_1 reads, in the same order.
             Ad = i * 2
             Ad = Ad + 32
-            write("#2" & vbCr & CStr(Ad) & vbCr & fin & vbCr)
+            write("#2" & vbCr & Ad & vbCr & fin & vbCr)
             ' The text is replaced, not appended, so only the last address and value stay visible.
             RTB1.Text = "Address" & Ad & "value" & fin
             pause(200)
@@ -229,9 +229,7 @@ Partial Public Class Form1
         ' This copies the value read from address 32 to address 4. Val turns a non-numeric reply
         ' into "0".
         write("#1" & vbCr & 32 & vbCr)
-        Dim ddd As String
-        ddd = Val(rx)
-        write("#2" & vbCr & 4 & vbCr & ddd & vbCr)
+        write("#2" & vbCr & 4 & vbCr & Val(rx) & vbCr)
         statusrx()
     End Sub
 
@@ -617,15 +615,15 @@ errhandler:
     Private Sub Button39_Click_1(sender As Object, e As EventArgs) Handles Button39.Click
         ' Address 968 is set to 0 before the channel values are written. Each track bar has its
         ' own even address from 902 to 916.
-        write("#2" & vbCr & CStr(968) & vbCr & CStr(0) & vbCr)
-        write("#2" & vbCr & CStr(906) & vbCr & CStr(VTrackBar6.Value) & vbCr)
-        write("#2" & vbCr & CStr(908) & vbCr & CStr(VTrackBar4.Value) & vbCr)
-        write("#2" & vbCr & CStr(904) & vbCr & CStr(VTrackBar9.Value) & vbCr)
-        write("#2" & vbCr & CStr(902) & vbCr & CStr(VTrackBar5.Value) & vbCr)
-        write("#2" & vbCr & CStr(910) & vbCr & CStr(VTrackBar10.Value) & vbCr)
-        write("#2" & vbCr & CStr(912) & vbCr & CStr(VTrackBar2.Value) & vbCr)
-        write("#2" & vbCr & CStr(914) & vbCr & CStr(VTrackBar7.Value) & vbCr)
-        write("#2" & vbCr & CStr(916) & vbCr & CStr(VTrackBar8.Value) & vbCr)
+        write("#2" & vbCr & 968 & vbCr & 0 & vbCr)
+        write("#2" & vbCr & 906 & vbCr & VTrackBar6.Value & vbCr)
+        write("#2" & vbCr & 908 & vbCr & VTrackBar4.Value & vbCr)
+        write("#2" & vbCr & 904 & vbCr & VTrackBar9.Value & vbCr)
+        write("#2" & vbCr & 902 & vbCr & VTrackBar5.Value & vbCr)
+        write("#2" & vbCr & 910 & vbCr & VTrackBar10.Value & vbCr)
+        write("#2" & vbCr & 912 & vbCr & VTrackBar2.Value & vbCr)
+        write("#2" & vbCr & 914 & vbCr & VTrackBar7.Value & vbCr)
+        write("#2" & vbCr & 916 & vbCr & VTrackBar8.Value & vbCr)
 
         ' Each label shows the value just sent for one track bar, in the same order as the writes
         ' above.

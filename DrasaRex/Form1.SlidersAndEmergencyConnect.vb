@@ -352,7 +352,6 @@ Partial Public Class Form1
         Dim dosya As New OpenFileDialog
 
         Dim bos As System.IO.StreamReader
-        Dim okunacak As Integer
         ' The box is cleared before the dialog opens, so cancelling, or any failure below, leaves
         ' it empty.
         RichTextBox1.Clear()
@@ -390,7 +389,6 @@ Partial Public Class Form1
         Dim i As Integer
         Dim slice As String
         Dim meddelande As String
-        Dim str As String
         Dim a() As String
 
         meddelande = RichTextBox1.Text
@@ -437,7 +435,7 @@ Partial Public Class Form1
         RTB1.Refresh()
         RichTextBox1.Clear()
         Dim f3 As System.IO.StreamWriter
-        Dim start, bos, i As Integer
+        Dim bos, i As Integer
         ' The progress range matches the loop bounds below, so every i is a valid bar value.
         VProgressBar1.Minimum = 32
         VProgressBar1.Maximum = 832

@@ -49,8 +49,6 @@ Partial Public Class Form1
         Dim test23 As Integer
         Dim test24 As Integer
         Dim test25 As Integer
-        Dim test26 As Integer
-        Dim test27 As Integer
 
         ' VB's "/" always divides as floating point, so each level is computed as a Double. Only
         ' the finished sum is rounded into the Integer, using banker's rounding (half to even).
@@ -290,8 +288,6 @@ Partial Public Class Form1
         Dim test23 As Integer
         Dim test24 As Integer
         Dim test25 As Integer
-        Dim test26 As Integer
-        Dim test27 As Integer
 
         ' As in VTrackBar5_ValueChanged, each sum is a Double rounded half to even into the
         ' Integer.
@@ -505,8 +501,6 @@ Partial Public Class Form1
         Dim test23 As Integer
         Dim test24 As Integer
         Dim test25 As Integer
-        Dim test26 As Integer
-        Dim test27 As Integer
 
         ' As in VTrackBar5_ValueChanged, each sum is a Double rounded half to even into the
         ' Integer.
