@@ -4,13 +4,13 @@ Partial Public Class Form1
 
     Private Sub Button25_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button25.Click
         'Update firmware!
-        RTB1.Text = RTB1.Text & "Choose firmware file for uploading... " & Chr(13)
+        RTB1.Text = RTB1.Text & "Choose firmware file for uploading... " & vbCr
         RTB1.Refresh()
         Label89.Text = " Firmware upgrade progress bar..."
         Label89.Update()
         open_flash()
         If str_filename = "" Then
-            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
             RTB1.Refresh()
             Exit Sub
         End If
@@ -24,7 +24,7 @@ Partial Public Class Form1
         Dim flash_size As Long
         Dim fs As New FileStream(str_filename, FileMode.Open, FileAccess.Read)
         Dim br As New BinaryReader(fs)
-        RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & Chr(13)
+        RTB1.Text = RTB1.Text & "Firmware image choosed. CRC calculating..." & vbCr
         RTB1.Refresh()
         Dim nbytes As Long
         For nbytes = 0 To br.BaseStream.Length - 1
@@ -73,7 +73,7 @@ Partial Public Class Form1
         sendchk = 0
         sector = 0
         k = 1
-        RTB1.Text = RTB1.Text & "Temporary memory preparing... " & Chr(13)
+        RTB1.Text = RTB1.Text & "Temporary memory preparing... " & vbCr
         RTB1.Refresh()
 
         If SerialPort1.IsOpen = True Then
@@ -83,7 +83,7 @@ Partial Public Class Form1
             ' upload, where the code labels it save config.
             write("#2" & vbCr & "2" & vbCr & 0 & vbCr)
             pause(1000)
-            RTB1.Text = RTB1.Text & "Sending RESET request to communication port... " & SerialPort1.PortName & Chr(13)
+            RTB1.Text = RTB1.Text & "Sending RESET request to communication port... " & SerialPort1.PortName & vbCr
             RTB1.Refresh()
             ' Reads the lamp's replies until one is exactly "Resetting...". A lamp that stays
             ' silent ends the wait through write's read timeout, which closes the port.
@@ -92,7 +92,7 @@ Partial Public Class Form1
                 write("")
             Loop
             If Not SerialPort1.IsOpen Then Exit Sub
-            RTB1.Text = RTB1.Text & "Lamp resetted, firmware update in progress... Used file - " & str_filename & "  Please wait..." & Chr(13)
+            RTB1.Text = RTB1.Text & "Lamp resetted, firmware update in progress... Used file - " & str_filename & "  Please wait..." & vbCr
             RTB1.Refresh()
         Else
             ' If the port was closed, no reset request is sent, and the handshake below starts
@@ -127,11 +127,11 @@ flash_send:
         ' save-config write.
         If sector > flash_modulo Then
             SerialPort1.Write(Chr(4))
-            RTB1.Text = RTB1.Text & "Saving configuration..." & Chr(13)
+            RTB1.Text = RTB1.Text & "Saving configuration..." & vbCr
             RTB1.Refresh()
             pause(5000)
             write("#2" & vbCr & "2" & vbCr & 1 & vbCr) 'Save config.
-            RTB1.Text = RTB1.Text & "Firmware updated" & Chr(13)
+            RTB1.Text = RTB1.Text & "Firmware updated" & vbCr
             VProgressBar1.Value = 0 : VProgressBar1.Refresh()
             VProgressBar1a.Value = 0 : VProgressBar1a.Refresh()
             Exit Sub
@@ -184,7 +184,7 @@ flash_send:
             GoTo flash_send
         End If
         ' The log shows the sequence byte, the packet number and the byte the lamp replied with.
-        RTB1.Text = RTB1.Text & sendchk & " " & sector & " " & errf & " CRC ERROR" & Chr(13)
+        RTB1.Text = RTB1.Text & sendchk & " " & sector & " " & errf & " CRC ERROR" & vbCr
         SerialPort1.Close()
         SerialPort1.Dispose()
         Exit Sub
@@ -212,7 +212,7 @@ flash_send:
         Me.Refresh()
         If result = MsgBoxResult.Yes Then
             result = 0
-            RTB1.Text = RTB1.Text & "Memory erasing, please wait..." & Chr(13)
+            RTB1.Text = RTB1.Text & "Memory erasing, please wait..." & vbCr
             RTB1.Refresh()
             VProgressBar1.Minimum = 0 : VProgressBar1.Maximum = 2000
             VProgressBar1a.Minimum = 0 : VProgressBar1a.Maximum = 2000
@@ -221,9 +221,9 @@ flash_send:
             Dim i As Integer = 0
             For i = 0 To 2000 Step 2
                 If (i = 2) Then
-                    write("#2" & Chr(13) & i & Chr(13) & 1 & Chr(13))
+                    write("#2" & vbCr & i & vbCr & 1 & vbCr)
                 Else
-                    write("#2" & Chr(13) & i & Chr(13) & 0 & Chr(13))
+                    write("#2" & vbCr & i & vbCr & 0 & vbCr)
                 End If
                 VProgressBar1.Value = i
                 VProgressBar1.Update()
@@ -232,22 +232,22 @@ flash_send:
                 Me.Refresh()
             Next
             ' Address 2 set to 1 is what the code labels save config. A reset request follows it.
-            write("#2" & Chr(13) & 2 & Chr(13) & 1 & Chr(13)) 'Save config.
-            RTB1.Text = RTB1.Text & "Done." & Chr(13)
+            write("#2" & vbCr & 2 & vbCr & 1 & vbCr) 'Save config.
+            RTB1.Text = RTB1.Text & "Done." & vbCr
             RTB1.Refresh()
-            write("#100" & Chr(13))
+            write("#100" & vbCr)
         Else
-            RTB1.Text = RTB1.Text & "Cancelled." & Chr(13)
+            RTB1.Text = RTB1.Text & "Cancelled." & vbCr
             RTB1.Refresh()
         End If
     End Sub
 
     Private Sub Button27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'Read setting.
-        RTB1.Text = RTB1.Text & "Reading lamp setting process in progress. Please wait..." & Chr(13)
+        RTB1.Text = RTB1.Text & "Reading lamp setting process in progress. Please wait..." & vbCr
         RTB1.Refresh()
         get_data()
-        RTB1.Text = RTB1.Text & "Done." & Chr(13)
+        RTB1.Text = RTB1.Text & "Done." & vbCr
         RTB1.Refresh()
     End Sub
 
@@ -258,7 +258,7 @@ flash_send:
     Private Sub VTrackBar1_Scroll_1(ByVal sender As Object, ByVal e As System.Windows.Forms.ScrollEventArgs)
         'Test color command
         Dim actival As String
-        write("#1" & Chr(13) & "410" & Chr(13))
+        write("#1" & vbCr & "410" & vbCr)
         actival = CStr(Val(rx))
     End Sub
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
@@ -357,7 +357,7 @@ flash_send:
     End Sub
     Private Sub Button6_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
         ' read timer table
-        write("#1" & Chr(13) & "948" & Chr(13))
+        write("#1" & vbCr & "948" & vbCr)
         ' Address 948 holds the memory state. A value of 1 skips the table read entirely.
         Dim memstate As Byte
         memstate = CByte(Val(rx))
@@ -375,45 +375,45 @@ flash_send:
                 ' at 72, and its fade field is at 90.
                 a_send = ist * &H14 'Multipication of 20
                 a_send = a_send + &H20 'shift on 32 bytes.
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "Active program number"
+                write("#1" & vbCr & a_send & vbCr) 'Read "Active program number"
                 rx_int = CInt(Val(rx))
                 convert_int_time(rx_int)
                 DateTimePicker6.Text = str_time
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "Duration time start" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "Duration time start" 
                 rx_int = CInt(Val(rx))
                 convert_int_time(rx_int)
                 DateTimePicker7.Text = str_time
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "Duration time start" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "Duration time start" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown4.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "A Level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "A Level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown6.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "V Level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "V Level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown9.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "B Level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "B Level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown8.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "C Level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "C Level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown10.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "N Level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "N Level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown11.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "Fan level" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "Fan level" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown12.Value = CDec(rx_int)
                 a_send = a_send + 2
-                write("#1" & Chr(13) & a_send & Chr(13)) 'Read "Fade time" 
+                write("#1" & vbCr & a_send & vbCr) 'Read "Fade time" 
                 rx_int = CInt(Val(rx))
                 NumericUpDown13.Value = CDec(rx_int)
                 'at end of all fields... we will fill the table, that all right
@@ -431,14 +431,14 @@ flash_send:
                 ListBox1.Update()
                 ProgressBar1.Value = a_send
             Next ist
-            RTB1.Text = RTB1.Text & "PAR table loaded.." & Chr(13)
+            RTB1.Text = RTB1.Text & "PAR table loaded.." & vbCr
             RTB1.Refresh()
         End If
         'Read PAR program state. If PAR program is mounted (SPI flash or internal flash - 1, then we disable
         'read_par() and write_par() functions!!!!!
         If memstate = 1 Then 'Complete disable 1/2 functions!
             RTB1.Clear()
-            RTB1.Text = RTB1.Text & "Bali PAR Program mounted. Reading PAR table from lamp disabled." & Chr(13)
+            RTB1.Text = RTB1.Text & "Bali PAR Program mounted. Reading PAR table from lamp disabled." & vbCr
             RTB1.Refresh()
         End If
     End Sub
@@ -483,42 +483,42 @@ flash_send:
             tm = 60 * DateTimePicker6.Value.Hour + DateTimePicker6.Value.Minute
             data_to_write = ist * &H14 'Multiplication of 20
             data_to_write = data_to_write + &H20 'shift on 32 bytes.
-            write("#2" & Chr(13) & data_to_write & Chr(13) & tm & Chr(13))
+            write("#2" & vbCr & data_to_write & vbCr & tm & vbCr)
             DateTimePicker7.Text = Mid(StrNew, 14, 5)
             tm = 60 * DateTimePicker7.Value.Hour + DateTimePicker7.Value.Minute
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & tm & Chr(13)) 'Duration time start
+            write("#2" & vbCr & data_to_write & vbCr & tm & vbCr) 'Duration time start
             NumericUpDown4.Value = CDec(Val(Mid(StrNew, 22, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown4.Value & Chr(13)) 'A Level
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown4.Value & vbCr) 'A Level
             NumericUpDown6.Value = CDec(Val(Mid(StrNew, 28, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown6.Value & Chr(13))
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown6.Value & vbCr)
 
             NumericUpDown9.Value = CDec(Val(Mid(StrNew, 34, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown9.Value & Chr(13)) 'B Level
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown9.Value & vbCr) 'B Level
             NumericUpDown8.Value = CDec(Val(Mid(StrNew, 40, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown8.Value & Chr(13)) 'C Level 
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown8.Value & vbCr) 'C Level 
             NumericUpDown10.Value = CDec(Val(Mid(StrNew, 46, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown10.Value & Chr(13)) 'N Level
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown10.Value & vbCr) 'N Level
             NumericUpDown11.Value = CDec(Val(Mid(StrNew, 52, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown11.Value & Chr(13))
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown11.Value & vbCr)
             NumericUpDown12.Value = CDec(Val(Mid(StrNew, 58, 3)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown12.Value & Chr(13))
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown12.Value & vbCr)
             NumericUpDown13.Value = CDec(Val(Strings.Right(StrNew, 4)))
             data_to_write = data_to_write + 2
-            write("#2" & Chr(13) & data_to_write & Chr(13) & NumericUpDown13.Value & Chr(13))
+            write("#2" & vbCr & data_to_write & vbCr & NumericUpDown13.Value & vbCr)
             ' After each row, 0 is written to address 948 again.
-            write("#2" & Chr(13) & 948 & Chr(13) & 0 & Chr(13)) 'Set memory state to busy.
+            write("#2" & vbCr & 948 & vbCr & 0 & vbCr) 'Set memory state to busy.
             'Copy data to editing live.
             ProgressBar1.Value = data_to_write
         Next
-        RTB1.Text = RTB1.Text & "PAR table uploaded.." & Chr(13)
+        RTB1.Text = RTB1.Text & "PAR table uploaded.." & vbCr
         RTB1.Refresh()
         ProgressBar1.Value = 50
         'Now we can write data to Spi flash!

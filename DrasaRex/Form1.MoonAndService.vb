@@ -168,7 +168,7 @@ Partial Public Class Form1
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
         ' Refresh and Update repaint straight away, since this handler keeps the UI thread busy
         ' until it returns.
-        RTB1.Text = RTB1.Text & "Default settings programming in progress. Please wait..." & Chr(13)
+        RTB1.Text = RTB1.Text & "Default settings programming in progress. Please wait..." & vbCr
         RTB1.Refresh()
         Label89.Text = " Default settings programing process.."
         Label89.Update()
@@ -176,7 +176,7 @@ Partial Public Class Form1
         SerialPort1.DiscardInBuffer()
         SerialPort1.DiscardOutBuffer()
         write("#88" & vbCr)
-        RTB1.Text = RTB1.Text & rx & Chr(13)
+        RTB1.Text = RTB1.Text & rx & vbCr
         RTB1.Refresh()
         statustx()
 
@@ -300,13 +300,13 @@ Partial Public Class Form1
         write("#2" & vbCr & i & vbCr & 900 & vbCr)
         i = i + 2
         write("#2" & vbCr & i & vbCr & 100 & vbCr)
-        RTB1.Text = RTB1.Text & "Setting BT name, please wait..." & Chr(13)
+        RTB1.Text = RTB1.Text & "Setting BT name, please wait..." & vbCr
         RTB1.Refresh()
         pause(2000)
         ' #87 sends text rather than a number; the status line above calls it the BT name.
         write("#87" & vbCr & "Metis HyperionR2" & vbCr)
-        RTB1.Text = RTB1.Text & rx & Chr(13)
-        RTB1.Text = RTB1.Text & "Factory settings restored" & Chr(13)
+        RTB1.Text = RTB1.Text & rx & vbCr
+        RTB1.Text = RTB1.Text & "Factory settings restored" & vbCr
         RTB1.Refresh()
 
 
@@ -353,7 +353,7 @@ Partial Public Class Form1
         write("#2" & vbCr & 26 & vbCr & "0" & vbCr)
 
 
-        RTB1.Text = RTB1.Text & Chr(13) & "Done. Please restart your lamp and software.." & Chr(13)
+        RTB1.Text = RTB1.Text & vbCr & "Done. Please restart your lamp and software.." & vbCr
         RTB1.Refresh()
 
 

@@ -419,7 +419,7 @@ Partial Public Class Form1
             address = bos * 2
             address = address + 32
             ' Each send is "#2", the address and the value, each followed by a carriage return.
-            write("#2" & Chr(13) & address & Chr(13) & slice & Chr(13))
+            write("#2" & vbCr & address & vbCr & slice & vbCr)
             RTB1.Text = "Address" & address & "value" + slice
             ' Waits 200 ms after each value before sending the next.
             pause(200)
@@ -431,7 +431,7 @@ Partial Public Class Form1
     ''' Reads the scenario back from the lamp and saves it to a file.
     ''' </summary>
     Private Sub Button46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        RTB1.Text = RTB1.Text + "PAR scenario during encoding. Please wait.." & Chr(13)
+        RTB1.Text = RTB1.Text + "PAR scenario during encoding. Please wait.." & vbCr
         RTB1.Refresh()
         RichTextBox1.Clear()
         Dim f3 As System.IO.StreamWriter
@@ -446,13 +446,13 @@ Partial Public Class Form1
             VProgressBar1.Refresh()
             ' A read request is "#1" and the address, each followed by a carriage return. The line
             ' below appends rx after this write.
-            write("#1" & Chr(13) & i & Chr(13))
+            write("#1" & vbCr & i & vbCr)
 
             ' Every value is followed by a comma, so the text ends with one. Button44_Click drops
             ' the empty entry this leaves.
             RichTextBox1.Text += rx & ","
         Next
-        RTB1.Text = RTB1.Text + "PAR scenario reading is finished.." & Chr(13) + " Preparing for file export.." & Chr(13)
+        RTB1.Text = RTB1.Text + "PAR scenario reading is finished.." & vbCr + " Preparing for file export.." & vbCr
         RTB1.Refresh()
         Dim dosya2 As New SaveFileDialog
         dosya2.Filter = "DrasaRex Script [*.pss*]|*.pss|All Files [*.*]|*.*"
@@ -486,7 +486,7 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button49.Click
 
-        RTB1.Text = RTB1.Text + "Attempting to connect DrasaRex lamp" & Chr(13)
+        RTB1.Text = RTB1.Text + "Attempting to connect DrasaRex lamp" & vbCr
         RTB1.Refresh()
         connect()
         ' 700 ms in total passes between connect() and the "#88" command.
@@ -494,8 +494,8 @@ Partial Public Class Form1
         pause(200)
         ' The success message below and the tab unlocking follow whatever this write does; neither
         ' depends on a reply.
-        write("#88" & Chr(13))
-        RTB1.Text = RTB1.Text + "Emergency connect the lamp has been completed successfully" & Chr(13)
+        write("#88" & vbCr)
+        RTB1.Text = RTB1.Text + "Emergency connect the lamp has been completed successfully" & vbCr
         RTB1.Refresh()
         pause(500)
         TabPage2.Enabled = True
@@ -522,7 +522,7 @@ Partial Public Class Form1
     Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
         ' Address 930 receives the selected index, which is -1 when nothing is selected. This
         ' command carries an extra carriage return after the value.
-        write("#2" & Chr(13) & 930 & Chr(13) & ComboBox3.SelectedIndex & Chr(13) & Chr(13))
+        write("#2" & vbCr & 930 & vbCr & ComboBox3.SelectedIndex & vbCr & vbCr)
         RTB1.Text = ComboBox3.SelectedIndex
 
     End Sub
@@ -598,7 +598,7 @@ Partial Public Class Form1
         If SerialPort1.IsOpen() Then
             ' The lamp receives the unscaled slider value, not the divided figure shown in the
             ' NumericUpDown.
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 950 & Chr(13) & VTrackBar19.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 950 & vbCr & VTrackBar19.Value & vbCr)
 
         End If
     End Sub
@@ -613,7 +613,7 @@ Partial Public Class Form1
         a = VTrackBar14.Value / 2.5
         NumericUpDown6.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 952 & Chr(13) & VTrackBar14.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 952 & vbCr & VTrackBar14.Value & vbCr)
 
         End If
     End Sub
@@ -624,7 +624,7 @@ Partial Public Class Form1
         a = VTrackBar13.Value / 2.5
         NumericUpDown9.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 956 & Chr(13) & VTrackBar13.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 956 & vbCr & VTrackBar13.Value & vbCr)
 
         End If
     End Sub
@@ -635,7 +635,7 @@ Partial Public Class Form1
         a = VTrackBar11.Value / 2.5
         NumericUpDown8.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 954 & Chr(13) & VTrackBar11.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 954 & vbCr & VTrackBar11.Value & vbCr)
 
         End If
     End Sub
@@ -645,7 +645,7 @@ Partial Public Class Form1
         a = VTrackBar17.Value / 2.5
         NumericUpDown10.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 958 & Chr(13) & VTrackBar17.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 958 & vbCr & VTrackBar17.Value & vbCr)
 
         End If
 
@@ -656,7 +656,7 @@ Partial Public Class Form1
         a = VTrackBar12.Value / 2.5
         NumericUpDown11.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 960 & Chr(13) & VTrackBar12.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 960 & vbCr & VTrackBar12.Value & vbCr)
 
         End If
     End Sub
@@ -666,7 +666,7 @@ Partial Public Class Form1
         a = VTrackBar18.Value / 2.5
         NumericUpDown12.Value = a
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 964 & Chr(13) & VTrackBar18.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 964 & vbCr & VTrackBar18.Value & vbCr)
 
         End If
     End Sub
@@ -680,7 +680,7 @@ Partial Public Class Form1
         a = VTrackBar16.Value
         NumericUpDown13.Value = a / 2.5
         If SerialPort1.IsOpen() Then
-            If CheckBox3.Enabled Then write("#2" & Chr(13) & 962 & Chr(13) & VTrackBar16.Value & Chr(13))
+            If CheckBox3.Enabled Then write("#2" & vbCr & 962 & vbCr & VTrackBar16.Value & vbCr)
 
         End If
     End Sub
