@@ -12,7 +12,7 @@ Partial Public Class Form1
 
     Private Sub Button16_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
 
-        Dim Dusk_2_Dawn_Enable, i_time, dusk_time, dawn_time, i_level, d_time, d_value, dawn_level, d2d_inv As Integer
+        Dim Dusk_2_Dawn_Enable, i_time, dusk_time, dawn_time, i_time2, d_time, d_value, d_time2, d2d_inv As Integer
         Dim end_time, start_time As Integer
 
         ' Forced on so the chart block below always redraws after a read.
@@ -72,13 +72,13 @@ Partial Public Class Form1
         DateTimePicker9.Text = str_time
 
         write("#1" & vbCr & 1104 & vbCr)
-        i_level = Val(rx)
-        convert_int_time(i_level)
+        i_time2 = Val(rx)
+        convert_int_time(i_time2)
         DateTimePicker12.Text = str_time
 
         write("#1" & vbCr & 1106 & vbCr)
-        dawn_level = Val(rx)
-        convert_int_time(dawn_level)
+        d_time2 = Val(rx)
+        convert_int_time(d_time2)
         DateTimePicker13.Text = str_time
 
 

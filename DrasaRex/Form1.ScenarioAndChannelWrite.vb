@@ -178,34 +178,34 @@ Partial Public Class Form1
 
     Private Sub Button27_Click_2(sender As Object, e As EventArgs) Handles Button27.Click
 
-        Dim Price As String = RichTextBox1.Text
-        Dim ArrPrice() As String = Split(Price, ",")
+        Dim Scenario As String = RichTextBox1.Text
+        Dim ArrScenario() As String = Split(Scenario, ",")
 
         Dim e1 As Integer = -1
         Dim g As Integer
         Dim Ad As Integer
         Dim fin As String
-        For g = 0 To ArrPrice.Length - 1
+        For g = 0 To ArrScenario.Length - 1
             ' Blank entries are packed out and dropped by the ReDim, including the one after the
             ' trailing comma Button19_Click_1 leaves. For example "1,,2," sends 1 to address 32
             ' and 2 to address 34.
-            If Not ArrPrice(g) = "" Then    ' the check to remove your blanks from the array
+            If Not ArrScenario(g) = "" Then    ' the check to remove your blanks from the array
                 e1 = e1 + 1
-                ArrPrice(e1) = ArrPrice(g)
+                ArrScenario(e1) = ArrScenario(g)
             End If
         Next
-        ReDim Preserve ArrPrice(e1) ' once the looping is complete redim the array to remove all other null elements
+        ReDim Preserve ArrScenario(e1) ' once the looping is complete redim the array to remove all other null elements
 
         Dim i As Integer
         Ad = 0
 
-        VProgressBar1.Maximum = Math.Max(ArrPrice.Length - 1, 0)
+        VProgressBar1.Maximum = Math.Max(ArrScenario.Length - 1, 0)
         VProgressBar1.Minimum = 0
 
-        For i = 0 To ArrPrice.Length - 1 'this loop outputs the changed array
+        For i = 0 To ArrScenario.Length - 1 'this loop outputs the changed array
             VProgressBar1.Value = i
             VProgressBar1.Update()
-            fin = ArrPrice(i)
+            fin = ArrScenario(i)
 
             ' Each value goes to address 32 + 2 × its index, so value 0 lands at 32 and value 160
             ' at 352. These are the same even addresses Button19_Click_1 reads, in the same order.
@@ -482,8 +482,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub DateTimePicker1_ValueChanged(sender As Object, e As EventArgs) Handles DateTimePicker1.ValueChanged
-        Dim ppp As Integer
-        Dim phh As Integer
+        Dim linia As Integer
+        Dim linib As Integer
         If CheckBox6.Checked = True Then
 
             Chart1.Series("UART").Points.Clear()
@@ -497,21 +497,21 @@ Partial Public Class Form1
             ' over NumericUpDown5 to NumericUpDown1, stays flat until the end time, then ramps
             ' down over the same length to 0. For example, a start of 480 with NumericUpDown5 at
             ' 30 puts the top of the ramp at 510.
-            ppp = time_int1 + NumericUpDown5.Value
+            linia = time_int1 + NumericUpDown5.Value
             Label33.Text = CStr(time_int1)
             convert_time_int(DateTimePicker2.Text)
             Dim time_int2 As Integer = int_time
-            phh = time_int2 + NumericUpDown5.Value
+            linib = time_int2 + NumericUpDown5.Value
             Chart1.Series("UART").Points.AddXY(0, 0)
             Chart1.Series("UART").Points.AddXY(time_int1, 0)
 
 
-            Label8.Text = CStr(ppp)
-            Chart1.Series("UART").Points.AddXY(ppp, NumericUpDown1.Value)
+            Label8.Text = CStr(linia)
+            Chart1.Series("UART").Points.AddXY(linia, NumericUpDown1.Value)
             Chart1.Series("UART").Points.AddXY(time_int2, NumericUpDown1.Value)
-            Label9.Text = CStr(phh)
+            Label9.Text = CStr(linib)
 
-            Chart1.Series("UART").Points.AddXY(phh, 0)
+            Chart1.Series("UART").Points.AddXY(linib, 0)
             Chart1.Series("UART").Points.AddXY(1440, 0)
             Chart1.Series("UART").ChartType = DataVisualization.Charting.SeriesChartType.Line
             ' The X axis spans 0–1440 to match the chart's first and last points. Minor grid lines

@@ -16,8 +16,8 @@ Partial Public Class Form1
     Private Sub Button18_Click(sender As Object, e As EventArgs) Handles Button18.Click
         statustx()
 
-        Dim outport As Integer = 0
-        Dim outportset As Integer = 0
+        Dim memstate As Integer = 0
+        Dim ntransition As Integer = 0
 
         ' Each write frame is "#2", then the address, then the value, each ended by a carriage
         ' return. For example, an intensity of 75 goes out as "#2", "8", "75". Address 8 takes the
@@ -35,11 +35,11 @@ Partial Public Class Form1
         write("#1" + vbCr & 948 & vbCr)
         ' Val returns 0 for an empty or non-numeric reply, so a missing answer is treated the same
         ' as a reply of 0.
-        outport = Val(rx)
+        memstate = Val(rx)
 
         ' The on time, off time and ramp are written only when address 948 reads back as 0. Any
         ' other value skips them.
-        If (outport = 0) Then
+        If (memstate = 0) Then
             ' convert_time_int leaves its result in the shared int_time, so each write must come
             ' right after its own conversion. Otherwise it sends the previous picker's time.
             convert_time_int(DateTimePicker1.Text)
@@ -49,8 +49,8 @@ Partial Public Class Form1
             write("#2" + vbCr & 6 & vbCr & int_time & vbCr)
             ' The value is scaled by 60 before it is sent. For example, 2 becomes 120 and 1.5
             ' becomes 90. Assigning to an Integer rounds any fraction left after scaling.
-            outportset = NumericUpDown5.Value * 60
-            write("#2" + vbCr & 18 & vbCr & outportset & vbCr)
+            ntransition = NumericUpDown5.Value * 60
+            write("#2" + vbCr & 18 & vbCr & ntransition & vbCr)
         End If
         ' These two pairs of timer windows (1100/1102 and 1104/1106) are written whatever address
         ' 948 returned.
